@@ -1454,7 +1454,7 @@ Public Class Form1
     End Sub
     Public Shared Function GetAppPath()
         Return System.IO.Path.GetDirectoryName( _
-        System.Reflection.Assembly.GetExecutingAssembly().FullName)
+        System.Reflection.Assembly.GetExecutingAssembly().Location)
     End Function
 
     Private Sub pctBa_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pctBa01.Click, pctBa02.Click, pctBa03.Click, pctBa04.Click, pctBa05.Click, pctBa06.Click, pctBa07.Click, pctBa08.Click, pctBa09.Click, pctBa10.Click, pctBa11.Click, pctBa12.Click, pctBa13.Click, _
