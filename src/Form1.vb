@@ -1093,7 +1093,7 @@ Public Class Form1
                     v4 = -1
                 Else
                     no(4) = noOld + no1 - MaxBaX + 1
-                    If no(4) < MaxBaX Then v3 = -1 Else v3 = pctBa(no(4)).Tag
+                    If no(4) < 0 Then v3 = -1 Else v3 = pctBa(no(4)).Tag
                     no(5) = noOld + no1 + MaxBaX + 1
                     If no(5) >= MaxBa Then v4 = -1 Else v4 = pctBa(no(5)).Tag
                 End If
