@@ -212,6 +212,15 @@ Public Class GameTests
     End Sub
 
     <Fact>
+    Public Sub MenuAboutShowsABoxAndTheGameGoesOn()
+        Dim f = Game()
+        f.Answer("OK")
+        f.MenuItem3.PerformClick()
+        Assert.Equal(1, f.BoxesAnswered)
+        Assert.True(f.Timer1.Enabled)
+    End Sub
+
+    <Fact>
     Public Sub MenuNextAnsweredYesDealsANewGame()
         Dim f = Game(False)
         f.Put(27, 4)
