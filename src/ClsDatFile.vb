@@ -12,11 +12,12 @@ Public Class ClsDatFile
 
     ' ファイルのロード　ファイルがないか読めない時は初期値のまま
     Public Function LoadData() As Boolean
+        Dim fileDat As String = FilePath()
         Dim lines() As String
 
         Try
-            If Not File.Exists(FilePath()) Then Return False
-            lines = File.ReadAllLines(FilePath())
+            If Not File.Exists(fileDat) Then Return False
+            lines = File.ReadAllLines(fileDat)
             gameHiScore = CInt(lines(0))
             frmStyle = [Enum].Parse(GetType(UserStyle), lines(1))
         Catch ex As Exception

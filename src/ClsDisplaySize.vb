@@ -11,7 +11,7 @@ Public Class ClsDisplaySize
 
     Public Width As Integer
     Public Height As Integer
-    Public Zoom As Integer = 1
+    Public Zoom As Integer
     Public Type As Style
 
     Public Sub Check(ByVal screenWidth As Integer, ByVal screenHeight As Integer)
