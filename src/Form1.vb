@@ -717,7 +717,7 @@ Public Class Form1
     Private Sub UpdateScoreWithPoint()
         Dim addarr() As Integer
         Dim no As Integer
-        Dim flg As Boolean = True
+        Dim flg As Boolean = False
 
         UpdateScore()
 
@@ -765,7 +765,7 @@ Public Class Form1
                 ' The cursor pairs run from cards 0/1 to 40/41. Once the first next card would
                 ' move to index 44, this returns False and the pair at 42/43 never reaches the
                 ' cursor. The second next tag keeps its old value in that case.
-                If pNxtChip.cardIndex > MaxCards - 2 Then
+                If pNxtChip.cardIndex > MaxCards - 1 Then
                     pNxtChip.cardNo = -1
                     ' From here the first next Tag holds an Integer, not a CardsInfoStructure.
                     ' SetNextTag in NewGame must run before anything reads it as a structure

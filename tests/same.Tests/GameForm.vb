@@ -109,9 +109,18 @@ Friend Class GameForm
         Return Number(pctHiSc1, pctHiSc2, pctHiSc3, pctHiSc4, pctHiSc5)
     End Function
 
+    ' The visible added-points boxes, read as text: "+" and digits.
+    Public Function AddedPoints() As String
+        Dim boxes() As PictureBox = {pctNumAdd1, pctNumAdd2, pctNumAdd3, pctNumAdd4, pctNumAdd5}
+        Return String.Concat(boxes.Where(Function(d) d.Visible).Select(Function(d) "0123456789+"(Shown(NumberPictures(), d))))
+    End Function
+
+    Private Function NumberPictures() As PictureBox()
+        Return {pctNum0, pctNum1, pctNum2, pctNum3, pctNum4, pctNum5, pctNum6, pctNum7, pctNum8, pctNum9, pctNumA}
+    End Function
+
     Private Function Number(ByVal ParamArray digits() As PictureBox) As Integer
-        Dim pictures() As PictureBox = {pctNum0, pctNum1, pctNum2, pctNum3, pctNum4, pctNum5, pctNum6, pctNum7, pctNum8, pctNum9}
-        Return digits.Aggregate(0, Function(n, d) n * 10 + Shown(pictures, d))
+        Return digits.Aggregate(0, Function(n, d) n * 10 + Shown(NumberPictures(), d))
     End Function
 
     Private Shared Function Shown(ByVal pictures() As PictureBox, ByVal picture As PictureBox) As Integer

@@ -121,7 +121,7 @@ Public Class GameTests
 
     ' The pair lands on cells 22 (a) and 27 (b), beside a at 21 and b at 26: the first pass clears
     ' those four cells whether or not a and b are equal. y at 16 then falls to 26, beside y at 25,
-    ' and z at 11 falls to 21: the second pass clears the two y.
+    ' and z at 11 falls to 21: the second pass clears the two y. Each pass shows the points so far.
     <Fact>
     Public Sub ChainScoresTwoPerCellOnTheFirstPassAndFourOnTheSecond()
         Dim f = Game()
@@ -129,7 +129,14 @@ Public Class GameTests
         Dim y = GameForm.Others(a, b)(0), z = GameForm.Others(a, b)(1)
         f.Put(21, a) : f.Put(26, b) : f.Put(25, y) : f.Put(16, y) : f.Put(11, z)
 
-        f.Drop()
+        For i As Integer = 1 To 5
+            f.Press(Keys.Down)
+        Next
+        f.Tick(6)
+        Assert.Equal("+8", f.AddedPoints())
+        f.Tick(10)
+        Assert.Equal("+16", f.AddedPoints())
+        f.Tick(10)
 
         Assert.Equal(2 * 4 + 4 * 2, f.Score())
         Dim expected = Empty()
@@ -209,6 +216,26 @@ Public Class GameTests
         f.Drop()
         Assert.Same(f.pctOver.Image, f.pctMessage.Image)
         Assert.Equal(Math.Max(firstScore, f.Score()), f.HiScore())
+    End Sub
+
+    ' The board is emptied before each drop, so every pair comes in until the deck runs out.
+    <Fact>
+    Public Sub DeckRunsOutAfterTheTwentyFirstPairWithClearAndTheHighScoreKeepsTheScore()
+        Dim f = Game()
+        Dim pairs As New List(Of Integer())
+        Do Until f.pctMessage.Visible OrElse pairs.Count > 30
+            pairs.Add(f.Pair())
+            For i As Integer = 0 To 29
+                f.Put(i, -1)
+            Next
+            f.Drop()
+        Loop
+
+        Assert.Equal(21, pairs.Count)
+        Assert.Equal({10, 10}, pairs.Last())
+        Assert.Same(f.pctClear.Image, f.pctMessage.Image)
+        Assert.True(f.Score() >= 4)
+        Assert.Equal(f.Score(), f.HiScore())
     End Sub
 
     <Fact>
