@@ -8,6 +8,7 @@ Friend Class GameForm
 
     Public Shared ReadOnly DatPath As String = Path.Combine(Path.GetDirectoryName(GetType(Form1).Assembly.Location), "Colums.dat")
     Private Shared ReadOnly TimerTick As MethodInfo = GetType(Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance)
+    Private Shared ReadOnly ControlMouseDown As MethodInfo = GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance)
     Private answerer As Timer
 
     ' Shows the form (Form1_Load runs), stops its timers so that only Tick moves the game, and
@@ -19,10 +20,15 @@ Friend Class GameForm
         Tick(5)
     End Sub
 
-    Public Sub Tick(Optional ByVal count As Integer = 1)
+    ' Ticks Timer1, or the timer given (Timer2 brings the pressed arrows back).
+    Public Sub Tick(Optional ByVal count As Integer = 1, Optional ByVal timer As Timer = Nothing)
         For i As Integer = 1 To count
-            TimerTick.Invoke(Timer1, New Object() {EventArgs.Empty})
+            TimerTick.Invoke(If(timer, Timer1), New Object() {EventArgs.Empty})
         Next
+    End Sub
+
+    Public Sub MouseDownOn(ByVal picture As PictureBox)
+        ControlMouseDown.Invoke(picture, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
     End Sub
 
     Public Sub Press(ByVal key As Keys)

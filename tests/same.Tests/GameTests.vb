@@ -239,6 +239,33 @@ Public Class GameTests
     End Sub
 
     <Fact>
+    Public Sub ArrowImagesActAsTheirKeysAndSpringBackAfterTwoTicks()
+        Dim f = Game()
+        f.DropEqualPairsAside()
+        ' the arrows its keys pressed spring back
+        f.Tick(2, f.Timer2)
+        Dim pair = f.Pair()
+        Dim push = Sub(arrow As PictureBox)
+                       Dim full = arrow.Bounds
+                       f.MouseDownOn(arrow)
+                       Assert.Equal(New Drawing.Size(CInt(full.Width * 2 / 3), CInt(full.Height * 2 / 3)), arrow.Size)
+                       f.Tick(1, f.Timer2)
+                       Assert.NotEqual(full, arrow.Bounds)
+                       f.Tick(1, f.Timer2)
+                       Assert.Equal(full, arrow.Bounds)
+                   End Sub
+
+        push(f.pctArrowLt)
+        Assert.Equal(1, f.PairCell())
+        push(f.pctArrowRt)
+        Assert.Equal(2, f.PairCell())
+        push(f.pctArrowUp)
+        Assert.Equal({pair(1), pair(0)}, f.Pair())
+        push(f.pctArrowDn)
+        Assert.Equal(7, f.PairCell())
+    End Sub
+
+    <Fact>
     Public Sub MenuAboutShowsABoxAndTheGameGoesOn()
         Dim f = Game()
         f.Answer("OK")
