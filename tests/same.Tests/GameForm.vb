@@ -118,7 +118,8 @@ Friend Class GameForm
     ' The visible added-points boxes, read as text: "+" and digits.
     Public Function AddedPoints() As String
         Dim boxes() As PictureBox = {pctNumAdd1, pctNumAdd2, pctNumAdd3, pctNumAdd4, pctNumAdd5}
-        Return String.Concat(boxes.Where(Function(d) d.Visible).Select(Function(d) "0123456789+"(Shown(NumberPictures(), d))))
+        Dim pictures() As PictureBox = NumberPictures()
+        Return String.Concat(boxes.Where(Function(d) d.Visible).Select(Function(d) "0123456789+"(Shown(pictures, d))))
     End Function
 
     Private Function NumberPictures() As PictureBox()
@@ -126,7 +127,8 @@ Friend Class GameForm
     End Function
 
     Private Function Number(ByVal ParamArray digits() As PictureBox) As Integer
-        Return digits.Aggregate(0, Function(n, d) n * 10 + Shown(NumberPictures(), d))
+        Dim pictures() As PictureBox = NumberPictures()
+        Return digits.Aggregate(0, Function(n, d) n * 10 + Shown(pictures, d))
     End Function
 
     Private Shared Function Shown(ByVal pictures() As PictureBox, ByVal picture As PictureBox) As Integer
