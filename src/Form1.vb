@@ -876,6 +876,8 @@ Public Class Form1
     Private Sub KeyOpening(ByVal keycode As Integer)
         Dim no As Integer
 
+        ' Keys wait for the opening tick: leaving the Opening state before it would skip the deal.
+        If timDelete > 0 Then Exit Sub
         Select Case keycode
             Case Keys.Enter, Keys.Space
                 pctMessage.Visible = False
