@@ -1480,7 +1480,7 @@ Public Class Form1
                 file = "D:\User\pro\VellaRel\same\wave\kurun.wav"
 
             Case SoundNo.Over
-                file = "D:\User\pro\VellaRel\same\wave\kwanwvwav"
+                file = "D:\User\pro\VellaRel\same\wave\kwanwv.wav"
 
             Case SoundNo.Clear
                 file = "D:\User\pro\VellaRel\same\wave\wanapon.wav"
@@ -1490,7 +1490,7 @@ Public Class Form1
 
         End Select
 
-        Dim sound As New Sound("D:\User\pro\VellaRel\same\wave\kon.wav")
+        Dim sound As New Sound(file)
         sound.Play()
 
     End Sub
