@@ -370,7 +370,7 @@ Public Class Form1
                     posX = pctBa(0).Location.X - sizeBox * 1.5
                 End If
 
-                posY = pctBa01.Location.Y + 0
+                posY = pctBa01.Location.Y
                 posNext(0) = posX : posNey(0) = posY
                 posNext(1) = posX : posNey(1) = posNey(0) + sizeBox
                 posNext(2) = posX : posNey(2) = posNey(1) + sizeBox
@@ -562,7 +562,7 @@ Public Class Form1
             str = str & noBackup(no).ToString & " "
             If no Mod 4 = 3 Then str = str & ControlChars.NewLine
         Next
-        DebugOut2(str.ToString)
+        DebugOut2(str)
         DebugOut2(" end ")
 
         ' ネクストカード初期設定
@@ -637,7 +637,6 @@ Public Class Form1
 
     ' 次のゲーム
     Private Sub NextGame(ByVal level As GameLevelType)
-        Dim no As Integer
 
         If MsgBox("新しく始めますか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) <> MsgBoxResult.Yes Then
             Exit Sub
@@ -830,7 +829,7 @@ Public Class Form1
 
     ' 盤の初期化
     Private Sub MakeTable()
-        Dim i, no, no2, noStt, noEnd As Integer
+        Dim no, no2 As Integer
         ' pctCards(MaxNumber) is the empty-cell image. Empty cells have Tag -1.
         no = pctCards.Length - 1
         For no2 = 0 To 29
@@ -844,8 +843,6 @@ Public Class Form1
         KeyMain(e.KeyCode)
     End Sub
     Private Sub KeyMain(ByVal keycode As Integer)
-
-        Dim no As Integer
 
         ' Arrow mouse-downs and board clicks also come through here, so the state gate applies to
         ' them too.
@@ -869,7 +866,6 @@ Public Class Form1
 
             Case Else
         End Select
-        Exit Sub
     End Sub
 
     ' オープニング
@@ -888,7 +884,6 @@ Public Class Form1
                 TimStartDel()
 
         End Select
-        Exit Sub
     End Sub
     ' ゲーム中
     Private Sub KeyGame(ByVal keycode As Integer)
@@ -915,7 +910,6 @@ Public Class Form1
                 TimeStartArrow(3)
                 CursorRight()
         End Select
-        Exit Sub
     End Sub
 
     ' ゲームオーバー
@@ -927,7 +921,6 @@ Public Class Form1
                 gameState = GameStateType.Game
                 TimStartDel()
         End Select
-        Exit Sub
     End Sub
 
     'タイマー　共通
@@ -1062,7 +1055,7 @@ Public Class Form1
         Dim v3 As Integer
         Dim v4 As Integer
         Dim no() As Integer
-        Dim no0, no1, no2, noOld, noNext, mm As Integer
+        Dim no0, no1, noOld, mm As Integer
         Dim retOver As Boolean = False
         Dim str As String
         ReDim no((4 + 1))
@@ -1165,12 +1158,8 @@ Public Class Form1
     Private Function CursorFix() As Integer
         Dim no As Integer
         Dim stt As Integer = 0
-        Dim ii As Integer
 
-        Dim pCsrChip As CardsInfoStructure
         Dim pCurChiup As CardsInfoStructure
-
-        pCsrChip = pctCursor1.Tag
         For no = 0 To pctCsrCard.Length - 1
             pCurChiup = pctCsrCard(no).Tag
             ' This writes the pair into the board and starts the chain count from 0 for
@@ -1214,7 +1203,6 @@ Public Class Form1
     Private Function CursorNext() As Integer
         Dim no As Integer
         Dim stt As Integer = 0
-        Dim ii As Integer
         For no = 0 To pctCsrCard.Length - 1
             pctCsrCard(no).Visible = False
         Next
@@ -1280,7 +1268,6 @@ Public Class Form1
     End Function
     ' カーソル左にうごかす
     Private Function CursorLeft() As Integer
-        Dim noNxt As Integer
         Dim csrChg(3) As Integer
         Dim no As Integer
 
@@ -1307,7 +1294,6 @@ Public Class Form1
 
     ' カーソル右に移動
     Private Function CursorRight() As Integer
-        Dim noNxt As Integer
         Dim csrChg(3) As Integer
         Dim no As Integer
         Dim pCurChiup As CardsInfoStructure
@@ -1336,8 +1322,6 @@ Public Class Form1
     ' カーソル下に移動
     Private Function CursorDown() As Integer
         Dim no As Integer
-        Dim num As Integer
-        Dim noNxt As Integer
         Dim csrChg(3) As Integer
         Dim pCurChiup As CardsInfoStructure
         DebugOut2("CursorDown()")
