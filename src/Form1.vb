@@ -890,23 +890,23 @@ Public Class Form1
         Select Case keycode
             ' Up and Z rotate and X rotates the other way. All three light the up arrow.
             Case Keys.Up, Keys.Z
-                PushAllow(0)
+                PushArrow(0)
                 TimeStartArrow(0)
                 CursorRotate(0)
             Case Keys.X
-                PushAllow(0)
+                PushArrow(0)
                 TimeStartArrow(0)
                 CursorRotate(1)
             Case Keys.Left
-                PushAllow(2)
+                PushArrow(2)
                 TimeStartArrow(2)
                 CursorLeft()
             Case Keys.Down
-                PushAllow(1)
+                PushArrow(1)
                 TimeStartArrow(1)
                 CursorDown()
             Case Keys.Right
-                PushAllow(3)
+                PushArrow(3)
                 TimeStartArrow(3)
                 CursorRight()
         End Select
@@ -1012,7 +1012,7 @@ Public Class Form1
             If timeArrow(no) > 0 Then
                 timeArrow(no) -= 1
                 If timeArrow(no) = 0 Then
-                    NormalAllow(no)
+                    NormalArrow(no)
                 End If
             End If
         Next
@@ -1394,14 +1394,14 @@ Public Class Form1
     Private Sub DebugOut2(ByVal str As String)
         TextBox1.Text = str & ControlChars.NewLine & TextBox1.Text
     End Sub
-    Private Sub PushAllow(ByVal no As Integer)
+    Private Sub PushArrow(ByVal no As Integer)
         Dim w As Integer
         Dim h As Integer
 
         ' A second press while the arrow is still shrunk is ignored, so the shrink never stacks.
         If timeArrow(no) > 0 Then Exit Sub
         ' Example with sizeBox 32: the arrow moves 5 px right and down and becomes 21 px square,
-        ' staying centred. NormalAllow moves it back by the same 5 px.
+        ' staying centred. NormalArrow moves it back by the same 5 px.
         w = pctArrow(no).Location.X + sizeBox / 3 / 2
         h = pctArrow(no).Location.Y + sizeBox / 3 / 2
         pctArrow(no).Location = New Point(w, h)
@@ -1409,7 +1409,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub NormalAllow(ByVal no As Integer)
+    Private Sub NormalArrow(ByVal no As Integer)
         Dim w As Integer
         Dim h As Integer
         w = pctArrow(no).Location.X - sizeBox / 3 / 2
