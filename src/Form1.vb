@@ -129,7 +129,7 @@ Public Class Form1
 
     Private gameScore As Integer
     Private gameHiScore As Integer
-    Private clearRelaition As Integer
+    Private clearChain As Integer
     Private clearPoint As Integer
 #End Region
 
@@ -158,7 +158,7 @@ Public Class Form1
 
         ' ゲームの初期化
         For no = 0 To cardsAll.Length - 1
-            ' Every slot gets an object, because ClearCards and Shaffle write into these entries
+            ' Every slot gets an object, because ClearCards and Shuffle write into these entries
             ' without creating them.
             cardsAll(no) = New ClsCards(Int(no / 10), no Mod 4)
         Next
@@ -551,7 +551,7 @@ Public Class Form1
         ClearCards()
 
         ' カードシャッフル
-        Shaffle()
+        Shuffle()
 
         Dim str As String = ""
         DebugOut2(MaxCards.ToString & " all cards ")
@@ -621,7 +621,7 @@ Public Class Form1
         Dim no, i, j As Integer
 
         ' This gives four entries for each number 0 to 10, filling cardsAll 0 to 43. It must run
-        ' before Shaffle, which only swaps existing numbers.
+        ' before Shuffle, which only swaps existing numbers.
         For i = 0 To MaxNumber
             For j = 0 To MaxSuit - 1
                 cardsAll(no).No = i
@@ -672,7 +672,7 @@ Public Class Form1
     End Sub
 
     ' シャッフル
-    Private Sub Shaffle()
+    Private Sub Shuffle()
         Dim no As Integer
         Dim tmp As Integer
         Dim rand As Integer
@@ -742,7 +742,7 @@ Public Class Form1
     End Sub
     ' 次のカード を検索しインデックス設定 戻り値：古いテーブル　１：OK　
     Private Function NextCard() As Boolean
-        Dim pCurChiup As CardsInfoStructure
+        Dim pCurChip As CardsInfoStructure
         Dim pNxtChip As CardsInfoStructure
         Dim no As Integer
 
@@ -755,10 +755,10 @@ Public Class Form1
         Try
             For no = 0 To pctNxtCard.Length - 1
 
-                pCurChiup = pctCsrCard(no).Tag
+                pCurChip = pctCsrCard(no).Tag
                 pNxtChip = pctNxtCard(no).Tag
-                pCurChiup.baIndex = pNxtChip.baIndex
-                pCurChiup.cardIndex = pNxtChip.cardIndex
+                pCurChip.baIndex = pNxtChip.baIndex
+                pCurChip.cardIndex = pNxtChip.cardIndex
 
                 pNxtChip.cardIndex += 2
                 ' The cursor pairs run from cards 0/1 to 40/41. Once the first next card would
@@ -772,10 +772,10 @@ Public Class Form1
                     pctNxtCard(no).Tag = -1
                     Return False
                 End If
-                pCurChiup.cardNo = cardsAll(pCurChiup.cardIndex).No
+                pCurChip.cardNo = cardsAll(pCurChip.cardIndex).No
                 pNxtChip.cardNo = cardsAll(pNxtChip.cardIndex).No
 
-                pctCsrCard(no).Tag = pCurChiup
+                pctCsrCard(no).Tag = pCurChip
                 pctNxtCard(no).Tag = pNxtChip
             Next
 
@@ -809,19 +809,19 @@ Public Class Form1
 
     ' カーソルの更新
     Private Function UpdateCursorImage() As Boolean
-        Dim pCurChiup As CardsInfoStructure
+        Dim pCurChip As CardsInfoStructure
         Dim no As Integer
         Dim nn As Integer
         Dim ret As Boolean = False
 
         For no = 0 To pctCsrCard.Length - 1
-            pCurChiup = pctCsrCard(no).Tag
+            pCurChip = pctCsrCard(no).Tag
             ' A card already in a cursor's spawn cell means the new pair cannot enter. The caller
             ' treats True as game over.
-            nn = pctBa(pCurChiup.baIndex).Tag
+            nn = pctBa(pCurChip.baIndex).Tag
             If nn > -1 Then ret = True ' すでにカードがある場合（ゲームオーバー）
-            pctCsrCard(no).Image = pctSel(pCurChiup.cardNo).Image
-            pctCsrCard(no).Location = pctBa(pCurChiup.baIndex).Location
+            pctCsrCard(no).Image = pctSel(pCurChip.cardNo).Image
+            pctCsrCard(no).Location = pctBa(pCurChip.baIndex).Location
         Next
         Return ret
 
@@ -1127,10 +1127,10 @@ Public Class Form1
         Next
 
         If markCount > 0 Then
-            ' clearRelaition is set to 0 in CursorFix and goes up once per pass that clears
+            ' clearChain is set to 0 in CursorFix and goes up once per pass that clears
             ' something, before points are counted. So the first pass scores 2 per cell, the
             ' second 4 and the third 8.
-            clearRelaition += 1
+            clearChain += 1
         End If
 
         If markCount > 0 Then retOver = True Else retOver = False
@@ -1147,7 +1147,7 @@ Public Class Form1
                 pctBa(mm).Tag = -1
                 ' Example: 3 cells in the first pass give 3 * 2 = 6, then 2 cells in the second
                 ' pass give 2 * 4 = 8. That is 14 in clearPoint when the chain ends.
-                clearPoint += 2 ^ clearRelaition
+                clearPoint += 2 ^ clearChain
             End If
         Next
         UpdateScoreWithPoint()
@@ -1159,16 +1159,16 @@ Public Class Form1
         Dim no As Integer
         Dim stt As Integer = 0
 
-        Dim pCurChiup As CardsInfoStructure
+        Dim pCurChip As CardsInfoStructure
         For no = 0 To pctCsrCard.Length - 1
-            pCurChiup = pctCsrCard(no).Tag
+            pCurChip = pctCsrCard(no).Tag
             ' This writes the pair into the board and starts the chain count from 0 for
             ' ClearSameCards.
             pctCsrCard(no).Visible = False
-            pctBa(pCurChiup.baIndex).Tag = pCurChiup.cardNo
-            pctBa(pCurChiup.baIndex).Image = pctCards(pCurChiup.cardNo).Image
+            pctBa(pCurChip.baIndex).Tag = pCurChip.cardNo
+            pctBa(pCurChip.baIndex).Image = pctCards(pCurChip.cardNo).Image
         Next
-        clearRelaition = 0
+        clearChain = 0
         Return stt
     End Function
 
@@ -1233,35 +1233,35 @@ Public Class Form1
         Dim stt As Integer = 0
         Dim ba(pctCsrCard.Length) As Integer
         Dim i As Integer
-        Dim pCurChiup As CardsInfoStructure
+        Dim pCurChip As CardsInfoStructure
         DebugOut2("CursorRotate " & sw)
 
         For no = 0 To pctCsrCard.Length - 1
-            pCurChiup = pctCsrCard(no).Tag
-            ba(no) = pCurChiup.baIndex
+            pCurChip = pctCsrCard(no).Tag
+            ba(no) = pCurChip.baIndex
         Next
 
         ' Both directions swap the two Tags. With a two-card pair, sw 0 and sw 1 give the same
         ' result.
         If sw = 0 Then
-            pCurChiup = pctCursor2.Tag
+            pCurChip = pctCursor2.Tag
             pctCursor2.Tag = pctCursor1.Tag
-            pctCursor1.Tag = pCurChiup
+            pctCursor1.Tag = pCurChip
         Else
-            pCurChiup = pctCursor1.Tag
+            pCurChip = pctCursor1.Tag
             pctCursor1.Tag = pctCursor2.Tag
-            pctCursor2.Tag = pCurChiup
+            pctCursor2.Tag = pCurChip
         End If
 
         ' Each cursor keeps its saved cell, and only the card data moves. So a rotation never
         ' needs a collision check.
         For i = 0 To pctCsrCard.Length - 1
-            pCurChiup = pctCsrCard(i).Tag
-            pCurChiup.baIndex = ba(i)
-            pctCsrCard(i).Image = pctSel(pCurChiup.cardNo).Image
-            pctCsrCard(i).Location = pctBa(pCurChiup.baIndex).Location
-            pctCsrCard(i).Tag = pCurChiup
-            DebugOut2(pCurChiup.cardIndex & " " & pCurChiup.cardNo & ControlChars.NewLine)
+            pCurChip = pctCsrCard(i).Tag
+            pCurChip.baIndex = ba(i)
+            pctCsrCard(i).Image = pctSel(pCurChip.cardNo).Image
+            pctCsrCard(i).Location = pctBa(pCurChip.baIndex).Location
+            pctCsrCard(i).Tag = pCurChip
+            DebugOut2(pCurChip.cardIndex & " " & pCurChip.cardNo & ControlChars.NewLine)
         Next
 
         Return -1
@@ -1271,21 +1271,21 @@ Public Class Form1
         Dim csrChg(3) As Integer
         Dim no As Integer
 
-        Dim pCurChiup As CardsInfoStructure
+        Dim pCurChip As CardsInfoStructure
         DebugOut2("CursorLeft()")
 
         For no = 0 To pctCsrCard.Length - 1
-            pCurChiup = pctCsrCard(no).Tag
-            csrChg(no) = MoveLeft(pCurChiup.baIndex)
+            pCurChip = pctCsrCard(no).Tag
+            csrChg(no) = MoveLeft(pCurChip.baIndex)
             If csrChg(no) = 0 Then Return 0
         Next
 
         For no = 0 To pctCsrCard.Length - 1
-            pCurChiup = pctCsrCard(no).Tag
-            pCurChiup.baIndex += csrChg(no)
-            pctCsrCard(no).Image = pctSel(pCurChiup.cardNo).Image
-            pctCsrCard(no).Location = pctBa(pCurChiup.baIndex).Location
-            pctCsrCard(no).Tag = pCurChiup
+            pCurChip = pctCsrCard(no).Tag
+            pCurChip.baIndex += csrChg(no)
+            pctCsrCard(no).Image = pctSel(pCurChip.cardNo).Image
+            pctCsrCard(no).Location = pctBa(pCurChip.baIndex).Location
+            pctCsrCard(no).Tag = pCurChip
         Next
 
         CursorLeft = -1
@@ -1296,24 +1296,24 @@ Public Class Form1
     Private Function CursorRight() As Integer
         Dim csrChg(3) As Integer
         Dim no As Integer
-        Dim pCurChiup As CardsInfoStructure
+        Dim pCurChip As CardsInfoStructure
 
         DebugOut2("CursorRight()")
 
         ' 移動可能かどうかの確認
         For no = 0 To pctCsrCard.Length - 1
-            pCurChiup = pctCsrCard(no).Tag
-            csrChg(no) = MoveRight(pCurChiup.baIndex)
+            pCurChip = pctCsrCard(no).Tag
+            csrChg(no) = MoveRight(pCurChip.baIndex)
             If csrChg(no) = 0 Then Return 0
         Next
 
         ' 移動
         For no = 0 To pctCsrCard.Length - 1
-            pCurChiup = pctCsrCard(no).Tag
-            pCurChiup.baIndex += csrChg(no)
-            pctCsrCard(no).Image = pctSel(pCurChiup.cardNo).Image
-            pctCsrCard(no).Location = pctBa(pCurChiup.baIndex).Location
-            pctCsrCard(no).Tag = pCurChiup
+            pCurChip = pctCsrCard(no).Tag
+            pCurChip.baIndex += csrChg(no)
+            pctCsrCard(no).Image = pctSel(pCurChip.cardNo).Image
+            pctCsrCard(no).Location = pctBa(pCurChip.baIndex).Location
+            pctCsrCard(no).Tag = pCurChip
         Next
 
         CursorRight = -1
@@ -1323,13 +1323,13 @@ Public Class Form1
     Private Function CursorDown() As Integer
         Dim no As Integer
         Dim csrChg(3) As Integer
-        Dim pCurChiup As CardsInfoStructure
+        Dim pCurChip As CardsInfoStructure
         DebugOut2("CursorDown()")
 
         ' 動くことが可能かどうかの確認
         For no = 0 To pctCsrCard.Length - 1
-            pCurChiup = pctCsrCard(no).Tag
-            csrChg(no) = MoveDown(pCurChiup.baIndex)
+            pCurChip = pctCsrCard(no).Tag
+            csrChg(no) = MoveDown(pCurChip.baIndex)
             If csrChg(no) = 0 Then
                 ' If any card of the pair is blocked, nothing moves. The pair locks after 500 ms,
                 ' and in the Fall state keys are ignored because KeyMain routes only Opening, Game
@@ -1342,11 +1342,11 @@ Public Class Form1
 
         ' 移動
         For no = 0 To pctCsrCard.Length - 1
-            pCurChiup = pctCsrCard(no).Tag
-            pCurChiup.baIndex += csrChg(no)
-            pctCsrCard(no).Image = pctSel(pCurChiup.cardNo).Image
-            pctCsrCard(no).Location = pctBa(pCurChiup.baIndex).Location
-            pctCsrCard(no).Tag = pCurChiup
+            pCurChip = pctCsrCard(no).Tag
+            pCurChip.baIndex += csrChg(no)
+            pctCsrCard(no).Image = pctSel(pCurChip.cardNo).Image
+            pctCsrCard(no).Location = pctBa(pCurChip.baIndex).Location
+            pctCsrCard(no).Tag = pCurChip
         Next
 
         Return -1
