@@ -289,8 +289,8 @@ Public Class Form1
         Dim no As Integer
         Dim posX As Integer
         Dim posY As Integer
-        Dim posNext() As Integer
-        Dim posNey() As Integer
+        Dim posNextX() As Integer
+        Dim posNextY() As Integer
         Dim dspStyle As ClsDisplaySize.Style
         Dim formWidth As Integer
         Dim formHeight As Integer
@@ -298,7 +298,7 @@ Public Class Form1
 
         Dim mx As Integer
         Dim my As Integer
-        Dim mNumAdd As Integer
+        Dim zoom As Integer
 
         Try
             PrimaryHeight = Screen.PrimaryScreen.Bounds.Height
@@ -308,7 +308,7 @@ Public Class Form1
             Call displaySize.Check(PrimaryWidth, PrimaryHeight)
             formWidth = displaySize.Width
             formHeight = displaySize.Height
-            mNumAdd = displaySize.Zoom
+            zoom = displaySize.Zoom
             dspStyle = displaySize.Type
 
             ' 表示は速度オーバーのため、除外
@@ -322,7 +322,7 @@ Public Class Form1
             frmStyleBak = frmStyle
 
             ' 盤座標
-            sizeBox = 32 * mNumAdd
+            sizeBox = 32 * zoom
 
             ' Example with sizeBox 32 and a form 240 x 260: posBaX = (240 - 208) / 2 = 16 and
             ' posBaY = (260 - 224) / 2 = 18. The 6.5 and 7 boxes leave room around the 5 x 6
@@ -361,8 +361,8 @@ Public Class Form1
             Next
 
             ' 次の３ます座標
-            ReDim posNext(MaxSuit - 1)
-            ReDim posNey(MaxSuit - 1)
+            ReDim posNextX(MaxSuit - 1)
+            ReDim posNextY(MaxSuit - 1)
             If dspStyle = ClsDisplaySize.Style.Horizontal Then
                 If (frmStyle = UserStyle.Left) Then
                     posX = pctBa(4).Location.X + sizeBox * 1.5
@@ -371,9 +371,9 @@ Public Class Form1
                 End If
 
                 posY = pctBa01.Location.Y
-                posNext(0) = posX : posNey(0) = posY
-                posNext(1) = posX : posNey(1) = posNey(0) + sizeBox
-                posNext(2) = posX : posNey(2) = posNey(1) + sizeBox
+                posNextX(0) = posX : posNextY(0) = posY
+                posNextX(1) = posX : posNextY(1) = posNextY(0) + sizeBox
+                posNextX(2) = posX : posNextY(2) = posNextY(1) + sizeBox
             Else
                 If (frmStyle = UserStyle.Left) Then
                     posX = pctBa(0).Location.X - sizeBox * 4 / 3
@@ -382,22 +382,22 @@ Public Class Form1
                 End If
 
                 posY = pctBa(0).Location.Y - sizeBox
-                posNext(0) = posX : posNey(0) = posY
-                posNext(1) = posX : posNey(1) = posNey(0) + sizeBox
-                posNext(2) = posX : posNey(2) = posNey(1) + sizeBox
+                posNextX(0) = posX : posNextY(0) = posY
+                posNextX(1) = posX : posNextY(1) = posNextY(0) + sizeBox
+                posNextX(2) = posX : posNextY(2) = posNextY(1) + sizeBox
 
             End If
 
             For i = 0 To pctNxtCard.Length - 1
                 pctNxtCard(i).Width = sizeBox
                 pctNxtCard(i).Height = sizeBox
-                pctNxtCard(i).Location = New Point(posNext(i), posNey(i))
+                pctNxtCard(i).Location = New Point(posNextX(i), posNextY(i))
                 pctNxtCard(i).Visible = True
 
                 pctCsrCard(i).Width = sizeBox
                 pctCsrCard(i).Height = sizeBox
             Next
-            TextBox1.Location = New Point(posX, posNey(2) + sizeBox)
+            TextBox1.Location = New Point(posX, posNextY(2) + sizeBox)
             TextBox1.Width = sizeBox * 2
 
             ' スコア座標
