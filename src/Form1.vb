@@ -347,9 +347,9 @@ Public Class Form1
             posY = posBaY
             no = 0
 
-            For my = 1 To 6
+            For my = 1 To MaxBaY
                 posX = posBaX
-                For mx = 1 To 5
+                For mx = 1 To MaxBaX
                     pctBa(no).Width = sizeBox
                     pctBa(no).Height = sizeBox
                     pctBa(no).Location = New Point(posX, posY)
@@ -472,8 +472,8 @@ Public Class Form1
             pctMessage.Height = sizeBox / 2
             ' The message is centred on the 5 x 6 board. With sizeBox 32 it sits at 48 px right
             ' and 88 px down from the first cell.
-            posX = pctBa01.Location.X + (sizeBox * 5 - pctMessage.Width) / 2
-            posY = pctBa01.Location.Y + (sizeBox * 6 - pctMessage.Height) / 2
+            posX = pctBa01.Location.X + (sizeBox * MaxBaX - pctMessage.Width) / 2
+            posY = pctBa01.Location.Y + (sizeBox * MaxBaY - pctMessage.Height) / 2
             pctMessage.Location = New Point(posX, posY)
 
             ' アロー座標
@@ -687,7 +687,7 @@ Public Class Form1
                 cardsAll(rand).No = tmp
             End If
         Next
-        cardsAll(43).No = 9
+        cardsAll(MaxCards - 1).No = 9
     End Sub
 
     'ハイスコア表示
@@ -829,12 +829,11 @@ Public Class Form1
 
     ' 盤の初期化
     Private Sub MakeTable()
-        Dim no, no2 As Integer
+        Dim no As Integer
         ' pctCards(MaxNumber) is the empty-cell image. Empty cells have Tag -1.
-        no = pctCards.Length - 1
-        For no2 = 0 To 29
-            pctBa(no2).Tag = -1
-            pctBa(no2).Image = pctCards(no).Image
+        For no = 0 To MaxBa - 1
+            pctBa(no).Tag = -1
+            pctBa(no).Image = pctCards(MaxNumber).Image
         Next
     End Sub
 
@@ -1069,11 +1068,11 @@ Public Class Form1
         ' For each occupied cell this compares the cell to its right, the one below, up-right and
         ' down-right. Every adjacent pair is tested once. markCount counts pairs, not cells, and a
         ' cell in two pairs is still cleared once.
-        For noOld = 0 To MaxBa - 1 Step 5
+        For noOld = 0 To MaxBa - 1 Step MaxBaX
             For no1 = 0 To MaxBaX - 1
                 v0 = pctBa(noOld + no1).Tag
                 no(2) = noOld + no1 + 1
-                If no1 Mod 5 = 4 Then v1 = -1 Else v1 = pctBa(no(2)).Tag
+                If no1 Mod MaxBaX = MaxBaX - 1 Then v1 = -1 Else v1 = pctBa(no(2)).Tag
                 no(3) = noOld + no1 + MaxBaX
                 ' The bottom row has no cell below, so -1 stands in and never matches a card
                 ' number.
@@ -1083,7 +1082,7 @@ Public Class Form1
                     v2 = -1
                 End If
 
-                If no1 Mod 5 = 4 Then
+                If no1 Mod MaxBaX = MaxBaX - 1 Then
                     v3 = -1
                     v4 = -1
                 Else
@@ -1135,7 +1134,7 @@ Public Class Form1
 
         If markCount > 0 Then retOver = True Else retOver = False
         str = ""
-        For mm = 0 To 29
+        For mm = 0 To MaxBa - 1
             str = str & " " & markBa(mm).ToString
             If mm Mod 5 = 5 Then
                 DebugOut2(str)
@@ -1358,7 +1357,7 @@ Public Class Form1
 
         ' Returns the step to add to baIndex, or 0 at the board edge or when the cell is taken.
         ' The movers apply it only if every card gets a non-zero step.
-        If no Mod 5 <> 0 Then
+        If no Mod MaxBaX <> 0 Then
             nn = pctBa(no - 1).Tag
             If nn < 0 Then num = -1
         End If
@@ -1368,7 +1367,7 @@ Public Class Form1
     Private Function MoveRight(ByVal no As Integer)
         Dim nn As Integer
         Dim num As Integer = 0
-        If no Mod 5 <> 4 Then
+        If no Mod MaxBaX <> MaxBaX - 1 Then
             nn = pctBa(no + 1).Tag
             If nn < 0 Then num = 1
         End If
@@ -1379,9 +1378,9 @@ Public Class Form1
         Dim nn As Integer
         Dim num As Integer = 0
         ' Cells 25 to 29 are the bottom row.
-        If no < 25 Then
-            nn = pctBa(no + 5).Tag
-            If nn < 0 Then num = 5
+        If no < MaxBa - MaxBaX Then
+            nn = pctBa(no + MaxBaX).Tag
+            If nn < 0 Then num = MaxBaX
         End If
         Return num
     End Function
