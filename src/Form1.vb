@@ -242,8 +242,8 @@ Public Class Form1
     Private Sub MenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
         Dim fileDat As ClsDatFile
 
-        ' In the shown code, only this menu path writes the data file. A failed save shows a
-        ' message and the form still closes.
+        ' Only this menu path writes the data file. A failed save shows a message and the form
+        ' still closes.
         If MsgBox("終了しますか？", MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
 
         Timer1.Enabled = False
