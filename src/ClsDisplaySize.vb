@@ -1,7 +1,7 @@
 ' 画面サイズからフォームの大きさを決める
 Public Class ClsDisplaySize
     Public Enum Style As Integer
-        vertical
+        Vertical
         Horizontal
     End Enum
 
@@ -19,7 +19,7 @@ Public Class ClsDisplaySize
         Dim baseHeight As Integer
 
         If screenHeight > screenWidth Then
-            Type = Style.vertical
+            Type = Style.Vertical
             baseWidth = BaseShort : baseHeight = BaseLong
         Else
             Type = Style.Horizontal

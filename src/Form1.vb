@@ -334,7 +334,7 @@ Public Class Form1
             Me.Height = formHeight
             Me.Width = formWidth
 
-            If dspStyle = ClsDisplaySize.Style.vertical Then
+            If dspStyle = ClsDisplaySize.Style.Vertical Then
                 If frmStyle = UserStyle.Left Then posBaX += sizeBox
             Else
                 ' Horizontal layout: the board moves right by 1.25 boxes for the left side or 0.25

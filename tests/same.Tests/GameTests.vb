@@ -339,7 +339,7 @@ Public Class GameTests
         Assert.Equal({3, 960, 720}, {size.Zoom, size.Width, size.Height})
 
         size.Check(768, 1024)
-        Assert.Equal(ClsDisplaySize.Style.vertical, size.Type)
+        Assert.Equal(ClsDisplaySize.Style.Vertical, size.Type)
         Assert.Equal({3, 720, 960}, {size.Zoom, size.Width, size.Height})
     End Sub
 End Class
