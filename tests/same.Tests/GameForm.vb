@@ -99,12 +99,12 @@ Friend Class GameForm
 
     Public Function Pair() As Integer()
         Dim pictures() As PictureBox = {pctSel01, pctSel02, pctSel03, pctSel04, pctSel05, pctSel06, pctSel07, pctSel08, pctSel09, pctSel10, pctCard10}
-        Return {Shown(pictures, pctCursor1), Shown(pictures, pctCursor2)}
+        Return {IndexShown(pictures, pctCursor1), IndexShown(pictures, pctCursor2)}
     End Function
 
     Public Function NextPair() As Integer()
         Dim pictures() As PictureBox = {pctCard01, pctCard02, pctCard03, pctCard04, pctCard05, pctCard06, pctCard07, pctCard08, pctCard09, pctCard12, pctCard11}
-        Return {Shown(pictures, pctNext1), Shown(pictures, pctNext2)}
+        Return {IndexShown(pictures, pctNext1), IndexShown(pictures, pctNext2)}
     End Function
 
     Public Function Score() As Integer
@@ -119,7 +119,7 @@ Friend Class GameForm
     Public Function AddedPoints() As String
         Dim boxes() As PictureBox = {pctNumAdd1, pctNumAdd2, pctNumAdd3, pctNumAdd4, pctNumAdd5}
         Dim pictures() As PictureBox = NumberPictures()
-        Return String.Concat(boxes.Where(Function(d) d.Visible).Select(Function(d) "0123456789+"(Shown(pictures, d))))
+        Return String.Concat(boxes.Where(Function(d) d.Visible).Select(Function(d) "0123456789+"(IndexShown(pictures, d))))
     End Function
 
     Private Function NumberPictures() As PictureBox()
@@ -128,10 +128,10 @@ Friend Class GameForm
 
     Private Function Number(ByVal ParamArray digits() As PictureBox) As Integer
         Dim pictures() As PictureBox = NumberPictures()
-        Return digits.Aggregate(0, Function(n, d) n * 10 + Shown(pictures, d))
+        Return digits.Aggregate(0, Function(n, d) n * 10 + IndexShown(pictures, d))
     End Function
 
-    Private Shared Function Shown(ByVal pictures() As PictureBox, ByVal picture As PictureBox) As Integer
+    Private Shared Function IndexShown(ByVal pictures() As PictureBox, ByVal picture As PictureBox) As Integer
         Return Array.FindIndex(pictures, Function(p) p.Image Is picture.Image)
     End Function
 
